@@ -61,6 +61,9 @@ Public Class Form1
 
         ManilaHeader1.Text = "TIC-TAC-TOE Manila 0.1 Beta"
 
+        ' The opening board is the board that NeuesSpiel leaves: empty cells in blue.
+        NeuesSpiel()
+
         ' X always moves first when the form opens.
         lblNaechster.ForeColor = Color.Red
         lblNaechster.Text = "X"
@@ -77,8 +80,8 @@ Public Class Form1
     End Sub
 
     Private Sub btn11_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn11.Click
-        ' Only an empty cell takes the current player's mark. The win check and turn change still
-        ' run after the click.
+        ' Only an empty cell takes the current player's mark. A click on a taken cell changes nothing.
+        If btn11.Text <> "" Then Exit Sub
         If btn11.Text = "" Then btn11.Text = lblNaechster.Text
         ' Colours the cell red if it now holds an X, leaving O cells blue.
         If btn11.Text = "X" Then btn11.ForeColor = Color.Red
@@ -87,6 +90,7 @@ Public Class Form1
     End Sub
 
     Private Sub btn12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn12.Click
+        If btn12.Text <> "" Then Exit Sub
         If btn12.Text = "" Then btn12.Text = lblNaechster.Text
         If btn12.Text = "X" Then btn12.ForeColor = Color.Red
 
@@ -96,6 +100,7 @@ Public Class Form1
     End Sub
 
     Private Sub btn13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn13.Click
+        If btn13.Text <> "" Then Exit Sub
         If btn13.Text = "" Then btn13.Text = lblNaechster.Text
         If btn13.Text = "X" Then btn13.ForeColor = Color.Red
 
@@ -105,6 +110,7 @@ Public Class Form1
     End Sub
 
     Private Sub btn21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn21.Click
+        If btn21.Text <> "" Then Exit Sub
         If btn21.Text = "" Then btn21.Text = lblNaechster.Text
         If btn21.Text = "X" Then btn21.ForeColor = Color.Red
 
@@ -114,6 +120,7 @@ Public Class Form1
     End Sub
 
     Private Sub btn22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn22.Click
+        If btn22.Text <> "" Then Exit Sub
         If btn22.Text = "" Then btn22.Text = lblNaechster.Text
         If btn22.Text = "X" Then btn22.ForeColor = Color.Red
 
@@ -123,6 +130,7 @@ Public Class Form1
     End Sub
 
     Private Sub btn23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn23.Click
+        If btn23.Text <> "" Then Exit Sub
         If btn23.Text = "" Then btn23.Text = lblNaechster.Text
         If btn23.Text = "X" Then btn23.ForeColor = Color.Red
 
@@ -132,6 +140,7 @@ Public Class Form1
     End Sub
 
     Private Sub btn31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn31.Click
+        If btn31.Text <> "" Then Exit Sub
         If btn31.Text = "" Then btn31.Text = lblNaechster.Text
         If btn31.Text = "X" Then btn31.ForeColor = Color.Red
 
@@ -141,6 +150,7 @@ Public Class Form1
     End Sub
 
     Private Sub btn32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn32.Click
+        If btn32.Text <> "" Then Exit Sub
         If btn32.Text = "" Then btn32.Text = lblNaechster.Text
         If btn32.Text = "X" Then btn32.ForeColor = Color.Red
 
@@ -150,6 +160,7 @@ Public Class Form1
     End Sub
 
     Private Sub btn33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn33.Click
+        If btn33.Text <> "" Then Exit Sub
         If btn33.Text = "" Then btn33.Text = lblNaechster.Text
         If btn33.Text = "X" Then btn33.ForeColor = Color.Red
 
