@@ -80,7 +80,7 @@ Partial Class Form1
         Me.btn11.Name = "btn11"
         Me.btn11.Size = New System.Drawing.Size(45, 45)
         Me.btn11.TabIndex = 0
-        Me.btn11.Text = " "
+        Me.btn11.Text = ""
         '
         'btn12
         '
@@ -88,7 +88,7 @@ Partial Class Form1
         Me.btn12.Name = "btn12"
         Me.btn12.Size = New System.Drawing.Size(45, 45)
         Me.btn12.TabIndex = 1
-        Me.btn12.Text = " "
+        Me.btn12.Text = ""
         '
         'btn13
         '
@@ -96,7 +96,7 @@ Partial Class Form1
         Me.btn13.Name = "btn13"
         Me.btn13.Size = New System.Drawing.Size(45, 45)
         Me.btn13.TabIndex = 2
-        Me.btn13.Text = " "
+        Me.btn13.Text = ""
         '
         'btn21
         '
@@ -104,7 +104,7 @@ Partial Class Form1
         Me.btn21.Name = "btn21"
         Me.btn21.Size = New System.Drawing.Size(45, 45)
         Me.btn21.TabIndex = 3
-        Me.btn21.Text = " "
+        Me.btn21.Text = ""
         '
         'btn22
         '
@@ -112,7 +112,7 @@ Partial Class Form1
         Me.btn22.Name = "btn22"
         Me.btn22.Size = New System.Drawing.Size(45, 45)
         Me.btn22.TabIndex = 4
-        Me.btn22.Text = " "
+        Me.btn22.Text = ""
         '
         'btn23
         '
@@ -120,7 +120,7 @@ Partial Class Form1
         Me.btn23.Name = "btn23"
         Me.btn23.Size = New System.Drawing.Size(45, 45)
         Me.btn23.TabIndex = 5
-        Me.btn23.Text = " "
+        Me.btn23.Text = ""
         '
         'btn31
         '
@@ -128,7 +128,7 @@ Partial Class Form1
         Me.btn31.Name = "btn31"
         Me.btn31.Size = New System.Drawing.Size(45, 45)
         Me.btn31.TabIndex = 6
-        Me.btn31.Text = " "
+        Me.btn31.Text = ""
         '
         'btn32
         '
@@ -136,7 +136,7 @@ Partial Class Form1
         Me.btn32.Name = "btn32"
         Me.btn32.Size = New System.Drawing.Size(45, 45)
         Me.btn32.TabIndex = 7
-        Me.btn32.Text = " "
+        Me.btn32.Text = ""
         '
         'btn33
         '
@@ -144,7 +144,7 @@ Partial Class Form1
         Me.btn33.Name = "btn33"
         Me.btn33.Size = New System.Drawing.Size(45, 45)
         Me.btn33.TabIndex = 8
-        Me.btn33.Text = " "
+        Me.btn33.Text = ""
         '
         'ManilaHeader1
         '
