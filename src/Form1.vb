@@ -191,21 +191,21 @@ Public Class Form1
             SiegX()
             '//O
         ElseIf (btn11.Text = "O") AndAlso (btn12.Text = "O") AndAlso (btn13.Text = "O") Then
-            SiegY()
+            SiegO()
         ElseIf (btn21.Text = "O") AndAlso (btn22.Text = "O") AndAlso (btn23.Text = "O") Then
-            SiegY()
+            SiegO()
         ElseIf (btn31.Text = "O") AndAlso (btn32.Text = "O") AndAlso (btn33.Text = "O") Then
-            SiegY()
+            SiegO()
         ElseIf (btn11.Text = "O") AndAlso (btn22.Text = "O") AndAlso (btn33.Text = "O") Then
-            SiegY()
+            SiegO()
         ElseIf (btn31.Text = "O") AndAlso (btn22.Text = "O") AndAlso (btn13.Text = "O") Then
-            SiegY()
+            SiegO()
         ElseIf (btn11.Text = "O") AndAlso (btn21.Text = "O") AndAlso (btn31.Text = "O") Then
-            SiegY()
+            SiegO()
         ElseIf (btn12.Text = "O") AndAlso (btn22.Text = "O") AndAlso (btn32.Text = "O") Then
-            SiegY()
+            SiegO()
         ElseIf (btn13.Text = "O") AndAlso (btn23.Text = "O") AndAlso (btn33.Text = "O") Then
-            SiegY()
+            SiegO()
         Else
             SpielerWechsel()
         End If
@@ -237,7 +237,7 @@ Public Class Form1
         MsgBox("Spieler X hat gewonnen !")
         NeuesSpiel()
     End Sub
-    Public Sub SiegY()
+    Public Sub SiegO()
         GewinneAddierenO()
 
         MsgBox("Spieler 0 hat gewonnen !")
