@@ -79,7 +79,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub btn11_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn11.Click
+    Private Sub btn11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn11.Click
         ' Only an empty cell takes the current player's mark. A click on a taken cell changes nothing.
         If btn11.Text <> "" Then Exit Sub
         If btn11.Text = "" Then btn11.Text = lblNaechster.Text
@@ -249,7 +249,7 @@ Public Class Form1
     ''' <summary>
     ''' Clears only the win tallies. The board and the next player stay as they are.
     ''' </summary>
-    Private Sub ManilaButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnResettStats.Click
+    Private Sub btnResettStats_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnResettStats.Click
         lblGewinneX.Text = "0"
         lblGewinneO.Text = "0"
 
